@@ -505,7 +505,7 @@ Public Class Application
                             ' The speed is always 19200 here; the VELOCIDAD value that EndApp
                             ' saves is not read back.
                             .Velocidad = 19200
-                            .Paridad = Solnetra.Comm.CommBase.Parity.no
+                            .Paridad = Solnetra.Comm.CommBase.Parity.None
                             .DataBits = 8
                             .BitStop = Solnetra.Comm.CommBase.StopBits.one
                         End With

@@ -23,7 +23,7 @@ Partial Public Class frmPpal
         Me.DireccionIP3.AutoScrollMargin = CType(resources.GetObject("DireccionIP3.AutoScrollMargin"), System.Drawing.Size)
         Me.DireccionIP3.AutoScrollMinSize = CType(resources.GetObject("DireccionIP3.AutoScrollMinSize"), System.Drawing.Size)
         Me.DireccionIP3.BackgroundImage = CType(resources.GetObject("DireccionIP3.BackgroundImage"), System.Drawing.Image)
-        Me.DireccionIP3.CANHDirIP = "255.255.255.255"
+        Me.DireccionIP3.direccionIP = "255.255.255.255"
         Me.DireccionIP3.Dock = CType(resources.GetObject("DireccionIP3.Dock"), System.Windows.Forms.DockStyle)
         Me.DireccionIP3.Enabled = CType(resources.GetObject("DireccionIP3.Enabled"), Boolean)
         Me.DireccionIP3.Font = CType(resources.GetObject("DireccionIP3.Font"), System.Drawing.Font)
@@ -228,7 +228,7 @@ Partial Public Class frmPpal
         Me.DireccionIP4.AutoScrollMargin = CType(resources.GetObject("DireccionIP4.AutoScrollMargin"), System.Drawing.Size)
         Me.DireccionIP4.AutoScrollMinSize = CType(resources.GetObject("DireccionIP4.AutoScrollMinSize"), System.Drawing.Size)
         Me.DireccionIP4.BackgroundImage = CType(resources.GetObject("DireccionIP4.BackgroundImage"), System.Drawing.Image)
-        Me.DireccionIP4.CANHDirIP = "255.255.255.255"
+        Me.DireccionIP4.direccionIP = "255.255.255.255"
         Me.DireccionIP4.Dock = CType(resources.GetObject("DireccionIP4.Dock"), System.Windows.Forms.DockStyle)
         Me.DireccionIP4.Enabled = CType(resources.GetObject("DireccionIP4.Enabled"), Boolean)
         Me.DireccionIP4.Font = CType(resources.GetObject("DireccionIP4.Font"), System.Drawing.Font)

@@ -53,7 +53,7 @@ Partial Public Class frmPpal
         Me.DireccionIP1.AutoScrollMargin = CType(resources.GetObject("DireccionIP1.AutoScrollMargin"), System.Drawing.Size)
         Me.DireccionIP1.AutoScrollMinSize = CType(resources.GetObject("DireccionIP1.AutoScrollMinSize"), System.Drawing.Size)
         Me.DireccionIP1.BackgroundImage = CType(resources.GetObject("DireccionIP1.BackgroundImage"), System.Drawing.Image)
-        Me.DireccionIP1.Direccion = "255.255.255.255"
+        Me.DireccionIP1.direccionIP = "255.255.255.255"
         Me.DireccionIP1.Dock = CType(resources.GetObject("DireccionIP1.Dock"), System.Windows.Forms.DockStyle)
         Me.DireccionIP1.Enabled = CType(resources.GetObject("DireccionIP1.Enabled"), Boolean)
         Me.DireccionIP1.Font = CType(resources.GetObject("DireccionIP1.Font"), System.Drawing.Font)
@@ -258,7 +258,7 @@ Partial Public Class frmPpal
         Me.DireccionIP2.AutoScrollMargin = CType(resources.GetObject("DireccionIP2.AutoScrollMargin"), System.Drawing.Size)
         Me.DireccionIP2.AutoScrollMinSize = CType(resources.GetObject("DireccionIP2.AutoScrollMinSize"), System.Drawing.Size)
         Me.DireccionIP2.BackgroundImage = CType(resources.GetObject("DireccionIP2.BackgroundImage"), System.Drawing.Image)
-        Me.DireccionIP2.Direccion = "255.255.255.255"
+        Me.DireccionIP2.direccionIP = "255.255.255.255"
         Me.DireccionIP2.Dock = CType(resources.GetObject("DireccionIP2.Dock"), System.Windows.Forms.DockStyle)
         Me.DireccionIP2.Enabled = CType(resources.GetObject("DireccionIP2.Enabled"), Boolean)
         Me.DireccionIP2.Font = CType(resources.GetObject("DireccionIP2.Font"), System.Drawing.Font)
