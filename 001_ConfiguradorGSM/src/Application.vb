@@ -18,11 +18,10 @@ Public Class Application
     Protected UserConfig As New UserConfiguration()
     Protected _SystemFont As Drawing.Font = Nothing
     ''' <summary>
-    ''' Gives the bare executable name with a leading backslash and ".cfg" added, e.g.
-    ''' ExecutablePath "C:\Tools\App.exe" with StartupPath "C:\Tools" gives "\App.exe.cfg", used
-    ''' as the file name in isolated storage.
+    ''' Gives the bare executable name with ".cfg" added, e.g. ExecutablePath "C:\Tools\App.exe"
+    ''' gives "App.exe.cfg", used as the file name in isolated storage.
     ''' </summary>
-    Protected ConfigurationFile As String = String.Format("{0}.cfg", Windows.Forms.Application.ExecutablePath.Replace(Windows.Forms.Application.StartupPath, ""))
+    Protected ConfigurationFile As String = String.Format("{0}.cfg", IO.Path.GetFileName(Windows.Forms.Application.ExecutablePath))
 #End Region
 
 #Region "General Exceptions Manager"

@@ -31,9 +31,10 @@ Public Class DireccionIP
     End Sub
 
     Public Sub New(ByVal direccionIP As String)
+        Me.New()
 
         Try
-            direccionIP = direccionIP
+            Me.direccionIP = direccionIP
 
         Catch e As Exception
 
@@ -44,6 +45,7 @@ Public Class DireccionIP
     End Sub
 
     Public Sub New(ByVal direccionIP() As Byte)
+        Me.New()
 
         Try
 
@@ -52,6 +54,7 @@ Public Class DireccionIP
                 For i As Integer = 0 To 3
                     _dirIP(i) = direccionIP(i)
                 Next
+                Me.direccionIP = String.Join(".", direccionIP)
             Else
                 Throw New Exception("Array de bytes no debe ser mayor a 4 elementos")
             End If

@@ -110,9 +110,9 @@ Partial Public Class frmPpal
             .ValueMember = "Numero"
             .DataSource = Solnetra.Comm.Utilities.GetCommPortDataSource()
         End With
-        ' Selecting the current port raises SelectedIndexChanged, which runs SetCommSettings and
-        ' stores the settings again.
-        cboPuertos.SelectedValue = Me.m_oApp.Comunicador.SerialPort.Puerto
+        ' Binding selected the first port. Selecting the port held above raises
+        ' SelectedIndexChanged, which runs SetCommSettings and stores the settings again.
+        cboPuertos.SelectedValue = CInt(Puerto)
     End Sub
 
     Private Sub CargarVelocidades()
@@ -519,6 +519,8 @@ Partial Public Class frmPpal
         ' open when the application ends.
         m_oApp.Comunicador.SerialPort.Close()
         System.Windows.Forms.Application.DoEvents()
+        ' Exit raises Closing again on this form; without this it would call itself forever.
+        RemoveHandler Me.Closing, AddressOf frmPpal_Closing
         System.Windows.Forms.Application.Exit()
     End Sub
 
