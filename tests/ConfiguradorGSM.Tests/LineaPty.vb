@@ -8,6 +8,7 @@ Public Class LineaPty
     Public ReadOnly Extremo As String
     Private ReadOnly m_Linea As String
     Private ReadOnly m_Socat As Process
+    Private m_Equipo As Process
     Private m_Salida As FileStream
     Private m_Entrada As FileStream
 
@@ -22,6 +23,17 @@ Public Class LineaPty
             If Date.Now > limite Then Throw New TimeoutException("socat no creó la línea " & m_Linea)
             Thread.Sleep(20)
         Loop
+    End Sub
+
+    ''' <summary>
+    ''' Attaches the device stand-in to the other end, reporting the given signal level.
+    ''' </summary>
+    Public Sub ConectarEquipo(Optional ByVal nivel As Integer = 20)
+        Dim inicio As New ProcessStartInfo("mono", String.Format("EquipoGSM.exe {0} {1}", Extremo, nivel))
+        inicio.UseShellExecute = False
+        inicio.RedirectStandardOutput = True
+        inicio.WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory
+        m_Equipo = Process.Start(inicio)
     End Sub
 
     Public Sub Escribir(ByVal texto As String)
@@ -51,6 +63,7 @@ Public Class LineaPty
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        If m_Equipo IsNot Nothing AndAlso Not m_Equipo.HasExited Then m_Equipo.Kill()
         If Not m_Socat.HasExited Then m_Socat.Kill()
         m_Socat.WaitForExit()
         For Each archivo As String In New String() {m_Linea, Extremo}
