@@ -1,4 +1,3 @@
-<Collection("Linea serie")>
 Public Class ComunicadorTests
 
     Private Const PUERTO As Integer = 9

@@ -1,4 +1,3 @@
-<Collection("Ventana")>
 Public Class DireccionIPTests
 
     Private Shared Sub Disparar(ByVal caja As TextBox, ByVal metodo As String, ByVal args As EventArgs)

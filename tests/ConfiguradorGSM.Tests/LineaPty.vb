@@ -1,3 +1,6 @@
+' The tests share the X display, the pty at COM9 and the program's log files: one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' A socat pty pair: one end is the program's COMn (/dev/ttyS(n-1)), the other a file that the
 ''' test writes to and reads from, as the device would.

@@ -1,7 +1,6 @@
 ''' <summary>
 ''' The program as a user starts it, in its own process, driven with xdotool.
 ''' </summary>
-<Collection("Ventana")>
 Public Class ProgramaTests
 
     Private Shared ReadOnly Carpeta As String = AppDomain.CurrentDomain.BaseDirectory

@@ -1,4 +1,3 @@
-<Collection("Linea serie")>
 Public Class PuertoSerieTests
 
     <Fact>

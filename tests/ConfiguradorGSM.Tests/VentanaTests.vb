@@ -1,4 +1,3 @@
-<Collection("Ventana")>
 Public Class VentanaTests
 
     Private Shared Function AbrirVentana(ByVal app As ConfiguradorGSM.Application) As frmPpal
@@ -11,9 +10,14 @@ Public Class VentanaTests
 
     <Fact>
     Public Sub LaVentanaAbreConSusListasYSinEdicionHastaLeer()
-        Using app As New ConfiguradorGSM.Application, ventana As frmPpal = AbrirVentana(app)
+        Using linea As New LineaPty(9), app As New ConfiguradorGSM.Application
+            ' The port kept from the last run is the one selected.
+            app.Comunicador.SerialPort.Puerto = 9
+            Dim ventana As frmPpal = AbrirVentana(app)
             Dim puertos As List(Of Solnetra.Comm.Utilities.PuertoCom) = Solnetra.Comm.Utilities.GetCommPortDataSource()
             Assert.Equal(puertos.Count, ventana.cboPuertos.Items.Count)
+            Assert.Equal(9, ventana.cboPuertos.SelectedValue)
+            Assert.Equal(9, app.Comunicador.SerialPort.Puerto)
             Assert.Equal(New String() {"Receptor IP", "Módulo inteligente"}, ventana.cboEquipos.Items.Cast(Of frmPpal.ItemLista).Select(Function(i) i.Texto))
             Assert.Equal(New String() {"1200", "9600", "19200", "38400", "57600", "115200"}, ventana.cboVelocidades.Items.Cast(Of String))
             Assert.Equal("19200", ventana.cboVelocidades.SelectedItem)
@@ -26,6 +30,7 @@ Public Class VentanaTests
             Next
             Assert.True(ventana.grpComm.Enabled)
             Assert.True(ventana.llReadCfgGral.Enabled)
+            ventana.Dispose()
         End Using
         ' Lets the X server hear that the window is gone.
         Windows.Forms.Application.DoEvents()
@@ -49,6 +54,31 @@ Public Class VentanaTests
             Assert.True(ventana.gbSocket2.Enabled)
             ventana.chkHabilitado2.Checked = False
             Assert.False(ventana.gbSocket2.Enabled)
+        End Using
+        Windows.Forms.Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub ElCicloDeSenalSigueAlEquipoCadaDosSegundos()
+        Using linea As New LineaPty(9), app As New ConfiguradorGSM.Application, ventana As frmPpal = AbrirVentana(app)
+            linea.ConectarEquipo(7)
+            app.Comunicador.SerialPort.Puerto = 9
+            ventana.grpSignaltest.Enabled = True
+
+            ventana.btnSignalTest.PerformClick()
+            Assert.Equal("Finalizar Ciclo", ventana.btnSignalTest.Text)
+            Dim limite As Date = Date.Now.AddSeconds(10)
+            Do Until ventana.lblNumSignal.Text = "7" OrElse Date.Now > limite
+                Windows.Forms.Application.DoEvents()
+                Thread.Sleep(50)
+            Loop
+            Assert.Equal(7, ventana.pgbarSeñal.Value)
+            Assert.Equal("7", ventana.lblNumSignal.Text)
+            Assert.Equal("-99", ventana.lblvalDbm.Text)
+
+            ventana.btnSignalTest.PerformClick()
+            Assert.False(ventana.tmrSenal.Enabled)
+            Assert.Equal("Iniciar Ciclo", ventana.btnSignalTest.Text)
         End Using
         Windows.Forms.Application.DoEvents()
     End Sub
