@@ -28,7 +28,7 @@ Public Class CommBase
         Friend port As String = "COM1:"
         Friend baudRate As Integer = 19200
         ''' <summary>
-        ''' Kept for the callers; a device file that goes away closes the port for good.
+        ''' Kept for the callers. A line that fails goes offline, and the next Open opens it again.
         ''' </summary>
         Public autoReopen As Boolean = False
 
@@ -78,6 +78,7 @@ Public Class CommBase
         If Not nombre.Success Then Return False
         Dim device As String = "/dev/ttyS" & (CInt(nombre.Groups(1).Value) - 1).ToString
 
+        CloseStreams()
         Try
             m_Input = New FileStream(device, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 8)
             m_Output = New FileStream(device, FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 8)

@@ -37,6 +37,7 @@ Public Class LineaPty
         inicio.RedirectStandardOutput = True
         inicio.WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory
         m_Equipo = Process.Start(inicio)
+        m_Equipo.BeginOutputReadLine()
     End Sub
 
     Public Sub Escribir(ByVal texto As String)
