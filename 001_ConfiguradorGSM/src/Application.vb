@@ -56,7 +56,7 @@ Public Class Application
                 If excepcion.StackTrace.ToString.Length > 0 Then
                     .AppendFormat("StackTrace: {0}{1}", excepcion.StackTrace.ToString, Environment.NewLine)
                 Else
-                    .AppendFormat("StackTrace: ---- {1}", Environment.NewLine)
+                    .AppendFormat("StackTrace: ---- {0}", Environment.NewLine)
                 End If
 
             End With
@@ -129,7 +129,7 @@ Public Class Application
         If ConfigurationSettings.AppSettings("FileNameForExceptionLog") <> "" Then
             FilePath = String.Format("{0}\{1}", AppDomain.CurrentDomain.BaseDirectory, ConfigurationSettings.AppSettings("FileNameForExceptionLog"))
         Else
-            FilePath = String.Format("{0}\{1}", AppDomain.CurrentDomain.BaseDirectory, "PegasusLog.err")
+            FilePath = String.Format("{0}\{1}", AppDomain.CurrentDomain.BaseDirectory, "ExceptionLog.log")
         End If
 
         Try
@@ -168,10 +168,13 @@ Public Class Application
     Public Overridable Sub SaveUserConfiguration()
         Try
             ' FileMode.Create replaces the whole file, so every save writes the full current
-            ' UserConfig. The store is per user and per domain.
-            Dim isoStream As New IsolatedStorageFileStream(ConfigurationFile, FileMode.Create, IsolatedStorageFile.GetUserStoreForDomain)
-            Me.UserConfig.WriteXml(isoStream)
-            isoStream.Close()
+            ' UserConfig, built in memory first so that a failed WriteXml leaves the file as it
+            ' was. The store is per user and per domain.
+            Dim datos As New IO.MemoryStream
+            Me.UserConfig.WriteXml(datos)
+            Using isoStream As New IsolatedStorageFileStream(ConfigurationFile, FileMode.Create, IsolatedStorageFile.GetUserStoreForDomain)
+                datos.WriteTo(isoStream)
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -184,8 +187,9 @@ Public Class Application
 
             Try
                 Me.UserConfig.ReadXml(isoStream)
-                isoStream.Close()
             Catch
+            Finally
+                isoStream.Close()
             End Try
         End If
     End Sub
@@ -280,6 +284,8 @@ Public Class Application
                 MyStreamWriter.Close()
                 fs.Close()
             Catch ex As Exception
+            Finally
+                If fs IsNot Nothing Then fs.Close()
             End Try
         Catch exp As Exception
         End Try
@@ -304,6 +310,8 @@ Public Class Application
             MyStreamWriter.Close()
             fs.Close()
         Catch ex As Exception
+        Finally
+            If fs IsNot Nothing Then fs.Close()
         End Try
     End Sub
 
@@ -375,7 +383,7 @@ Public Class Application
         ' Reads without creating; the row is created below only when it is missing.
         info = GetUserConfigurationRow(owner, propertyName)
         If info Is Nothing Then
-            If defaultValue <> Double.NaN Then
+            If Not Double.IsNaN(defaultValue) Then
                 info = GetUserConfigurationRow(owner, propertyName, True)
                 info.NumericValue = defaultValue
                 result = defaultValue
@@ -383,7 +391,8 @@ Public Class Application
         Else
             result = info.NumericValue
         End If
-        If Not defaultValue <> Double.NaN Then Throw New IndexOutOfRangeException
+        ' Still Nothing only when the row is missing and no default was given.
+        If info Is Nothing Then Throw New IndexOutOfRangeException
         Return result
     End Function
 
@@ -493,7 +502,12 @@ Public Class Application
                         .Reintentos = 1
                         .EsperaSegundos = 10
                         .ClosePort = False
-                        .IdentificadorEquipo = CByte(ConfigurationSettings.AppSettings("CommIdent"))
+                        Try
+                            .IdentificadorEquipo = CByte(ConfigurationSettings.AppSettings("CommIdent"))
+                        Catch ex As Exception
+                            .IdentificadorEquipo = Nothing
+                            WriteExceptionInformationToFile(ex)
+                        End Try
 
                         With .SerialPort
                             Try
@@ -527,8 +541,8 @@ Public Class Application
             Catch ex As Exception
                 ' After a failure the partly set up object stays in m_Comunicator, so later
                 ' reads return it without building it again; this read itself falls out of the
-                ' Get and returns Nothing. A missing or non-numeric CommIdent makes CByte
-                ' throw, as does "300", which is over 255.
+                ' Get and returns Nothing. A missing or non-numeric CommIdent, or one over 255,
+                ' is logged above and leaves the identifier at 0.
                 m_Comunicator.IdentificadorEquipo = Nothing
                 WriteExceptionInformationToFile(ex)
             End Try

@@ -85,11 +85,13 @@ Public Class DireccionIP
             ' Verifica que la IP esta bien formada
             If octetosDireccionIP.Length <> 4 Then Exit Property
 
+            Dim octetos(3) As Byte
             For i As Integer = 0 To 3
-                ' CByte throws on an empty or non-numeric part or on a value over 255, after the
-                ' earlier octets have already been replaced.
-                _dirIP(i) = CByte(octetosDireccionIP(i))
+                ' CByte throws on an empty or non-numeric part or on a value over 255, and the
+                ' address is left as it was.
+                octetos(i) = CByte(octetosDireccionIP(i))
             Next
+            octetos.CopyTo(_dirIP, 0)
 
             ' Setting Text raises TextChanged, which stores the same value back into the array.
             txtDirIP1.Text = Convert.ToString(_dirIP(0))
@@ -132,9 +134,9 @@ Public Class DireccionIP
 
     ' Méotodo que sólo permite ingresar números 
     Private Sub txtDirIP1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDirIP1.KeyPress
-        ' Pasted text does not pass through this filter, so the LostFocus handlers still have to
-        ' check each box.
-        If (Char.IsNumber(e.KeyChar) = False) Then
+        ' Control keys such as Backspace pass. Pasted text does not pass through this filter, so
+        ' the LostFocus handlers still have to check each box.
+        If (Char.IsNumber(e.KeyChar) = False) AndAlso Not Char.IsControl(e.KeyChar) Then
             e.Handled = True
         End If
 

@@ -399,6 +399,8 @@ Partial Public Class frmPpal
 
         Try
             Me.Cursor = Cursors.WaitCursor
+            ' A failed reading stops the timer in tmrSenal_Tick; the cycle then starts again.
+            If Not tmrSenal.Enabled Then estado = 0
 
             Select Case estado
                 Case 0
@@ -437,8 +439,8 @@ Partial Public Class frmPpal
             lblvalDbm.Text = CStr(-113 + (pgbarSeñal.Value * 2))
             lblNumSignal.Text = CStr(pgbarSeñal.Value)
         Catch ex As System.Exception
-            MessageBox.Show(ex.ToString)
             tmrSenal.Enabled = False
+            MessageBox.Show(ex.ToString)
             btnSignalTest.Text = "Iniciar Ciclo"
         Finally
             Me.Cursor = Cursors.Default

@@ -41,6 +41,9 @@ Public Class DireccionIPTests
             Dim digito As New KeyPressEventArgs("7"c)
             Disparar(ip.txtDirIP1, "OnKeyPress", digito)
             Assert.False(digito.Handled)
+            Dim borrar As New KeyPressEventArgs(ControlChars.Back)
+            Disparar(ip.txtDirIP1, "OnKeyPress", borrar)
+            Assert.False(borrar.Handled)
 
             ip.txtDirIP3.Text = "300"
             Disparar(ip.txtDirIP3, "OnLostFocus", EventArgs.Empty)

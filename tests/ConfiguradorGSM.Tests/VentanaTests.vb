@@ -84,6 +84,41 @@ Public Class VentanaTests
     End Sub
 
     <Fact>
+    Public Sub UnNivelDesconocidoDetieneElCicloYOtroClicLoReinicia()
+        Using linea As New LineaPty(9), app As New ConfiguradorGSM.Application, ventana As frmPpal = AbrirVentana(app)
+            linea.ConectarEquipo(99)
+            app.Comunicador.SerialPort.Puerto = 9
+            ventana.grpSignaltest.Enabled = True
+
+            ' Closes the error box, noting whether the timer still ran while it was open.
+            Dim tmrConAviso As Boolean? = Nothing
+            Dim cierre As New Windows.Forms.Timer With {.Interval = 200}
+            AddHandler cierre.Tick, Sub()
+                                        Dim aviso As Form = Windows.Forms.Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot ventana)
+                                        If aviso Is Nothing Then Return
+                                        tmrConAviso = ventana.tmrSenal.Enabled
+                                        aviso.Close()
+                                    End Sub
+            cierre.Start()
+            ventana.btnSignalTest.PerformClick()
+            Dim limite As Date = Date.Now.AddSeconds(10)
+            Do Until (tmrConAviso.HasValue AndAlso ventana.btnSignalTest.Text = "Iniciar Ciclo") OrElse Date.Now > limite
+                Windows.Forms.Application.DoEvents()
+                Thread.Sleep(50)
+            Loop
+            cierre.Dispose()
+            Assert.False(tmrConAviso)
+            Assert.False(ventana.tmrSenal.Enabled)
+
+            ventana.btnSignalTest.PerformClick()
+            Assert.True(ventana.tmrSenal.Enabled)
+            Assert.Equal("Finalizar Ciclo", ventana.btnSignalTest.Text)
+            ventana.btnSignalTest.PerformClick()
+        End Using
+        Windows.Forms.Application.DoEvents()
+    End Sub
+
+    <Fact>
     Public Sub PuertoVelocidadYFuenteGuardadosAlSalirSeLeenAlIniciar()
         Using app As New ConfiguradorGSM.Application
             app.StartApplication()
