@@ -48,7 +48,7 @@ Public Class g20ComUsrData
             Return m_portDestino
         End Get
         Set(ByVal value As Integer)
-            If m_portDestino > Integer.MaxValue Then
+            If value > UShort.MaxValue Then
                 Throw New OverflowException("Valor Excedido para el socket")
             End If
             m_portDestino = value
@@ -336,8 +336,9 @@ Public Class cfgGral
                 .Append(AsciiProtocol.LongToHexStr_LH(m_comTimer, 2))
 
                 For i As Integer = 0 To 3
-                    ' Each ID takes two bytes, so 65535 is the largest value that fits.
-                    .Append(AsciiProtocol.LongToHexStr(m_comId(i), 2))
+                    ' Each ID takes two bytes, low byte first as it is read, so 65535 is the
+                    ' largest value that fits.
+                    .Append(AsciiProtocol.LongToHexStr_LH(m_comId(i), 2))
                 Next
                 '*************************************************************************
                 '*************************************************************************

@@ -382,6 +382,7 @@ Public Class Comunicador
             Dim rInicio As Date
             Dim r As Integer
             Dim indexRta As Integer
+            Dim sRta As String = ""
             ' The characters at positions 3 and 4 of the packet identify the command, and
             ' VerificarRespuesta checks the reply against them. A packet shorter than five
             ' characters throws here.
@@ -428,9 +429,11 @@ Public Class Comunicador
                 Loop
                 ' A reply that fails the check counts as invalid and is cleared, so it is never
                 ' returned. No reply at all counts as unanswered. Either way the next attempt
-                ' follows.
-                If m_ModbusResponse.Length > 0 Then
-                    If AsciiProtocol.VerificarRespuesta(m_ModbusResponse, cmdModbus) Then
+                ' follows. The reply is taken once, so a line that arrives later is not returned
+                ' unchecked.
+                sRta = m_ModbusResponse
+                If sRta.Length > 0 Then
+                    If AsciiProtocol.VerificarRespuesta(sRta, cmdModbus) Then
                         With m_Estadisticas
                             .RtasValidas += 1
 
@@ -440,7 +443,7 @@ Public Class Comunicador
                         With m_Estadisticas
                             .RtaInvalidas += 1
                         End With
-                        m_ModbusResponse = ""
+                        sRta = ""
                     End If
                 Else
                     With m_Estadisticas
@@ -449,8 +452,8 @@ Public Class Comunicador
 
                 End If
             Next
-            Debug.WriteLine(String.Format("Respuesta: {0}", m_ModbusResponse))
-            Return m_ModbusResponse
+            Debug.WriteLine(String.Format("Respuesta: {0}", sRta))
+            Return sRta
         Catch ex As Exception
             Throw ex
         Finally

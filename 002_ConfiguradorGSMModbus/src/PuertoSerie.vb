@@ -69,14 +69,15 @@ Public Class PuertoSerie
             Return m_Puerto
         End Get
         Set(ByVal value As Integer)
-            ' Only ports 0–9 rebuild the port name, for example 3 gives "COM3:". Values of 10
-            ' or more are stored, but the previous name stays in use and no ParameterChange is
-            ' raised.
+            ' The port number rebuilds the port name, for example 3 gives "COM3:" and 12
+            ' gives "COM12:".
             Select Case value
                 Case Is < 0
                     Throw New ApplicationException("El puerto especificado es inválido")
                 Case Is >= 10
                     m_Puerto = value
+                    m_SerialPort = "COM" & m_Puerto.ToString & ":"
+                    OnParameterChange()
                 Case Else
                     m_Puerto = value
                     m_SerialPort = "COM" & m_Puerto.ToString & ":"
@@ -160,9 +161,12 @@ Public Class PuertoSerie
         m_Settings = New ModBusAsciiSettings
 
         With m_Settings
-            ' Only port name, speed and handshake go into SetStandard. Data bits, stop bits
-            ' and parity are not passed here.
+            ' Port name, speed and handshake go into SetStandard; data bits, stop bits and
+            ' parity are set after it.
             .SetStandard(m_SerialPort, Velocidad, HandShaking)
+            .dataBits = DataBits
+            .stopBits = BitStop
+            .parity = Paridad
             .autoReopen = True
 
             ' Lines end in CR LF (2 bytes) and packets start with ":", as in Modbus ASCII

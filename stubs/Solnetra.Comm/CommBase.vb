@@ -1,6 +1,6 @@
 ' Replacement for the maker's serial-line library (Solnetra.Comm), which cannot be had here.
 ' It holds only what the program calls. Port "COMn:" is the device file /dev/ttyS(n-1), opened
-' and set up as a raw line at the chosen speed; a reader thread hands every byte received to
+' and set up as a raw line at the chosen speed and data bits; a reader thread hands every byte to
 ' OnRxChar. Mono's SerialPort cannot open a pseudo-terminal, so the device file is used directly.
 Public Class CommBase
     Implements IDisposable
@@ -27,6 +27,12 @@ Public Class CommBase
     Public Class CommBaseSettings
         Friend port As String = "COM1:"
         Friend baudRate As Integer = 19200
+        Public dataBits As Integer = 8
+        ''' <summary>
+        ''' Only Parity.None and StopBits.One exist, and a raw line already has them.
+        ''' </summary>
+        Public parity As Parity = Parity.None
+        Public stopBits As StopBits = StopBits.One
         ''' <summary>
         ''' Kept for the callers. A line that fails goes offline, and the next Open opens it again.
         ''' </summary>
@@ -49,6 +55,7 @@ Public Class CommBase
 
     Private Const POLLIN As Short = 1
     Private Const TCSANOW As Integer = 0
+    Private Const CSIZE As UInteger = &H30UI
 
     Private Declare Function poll Lib "libc" (ByRef fds As PollFd, ByVal nfds As UInteger, ByVal timeout As Integer) As Integer
     Private Declare Function tcgetattr Lib "libc" (ByVal fd As Integer, ByVal termios As Byte()) As Integer
@@ -68,8 +75,8 @@ Public Class CommBase
     End Property
 
     ''' <summary>
-    ''' Asks CommSettings for the port and speed, then opens the device. False when the port name
-    ''' is not "COMn:" or the device cannot be opened and set up.
+    ''' Asks CommSettings for the port, speed and data bits, then opens the device. False when the
+    ''' port name is not "COMn:" or the device cannot be opened and set up.
     ''' </summary>
     Public Function Open() As Boolean
         If m_Online Then Return True
@@ -95,6 +102,10 @@ Public Class CommBase
             Return False
         End If
         cfmakeraw(termios)
+        ' c_cflag is the third 32-bit field; CSIZE (0x30) holds 5 to 8 data bits as 0 to 3.
+        Dim cflag As UInteger = BitConverter.ToUInt32(termios, 8)
+        cflag = (cflag And Not CSIZE) Or CUInt((settings.dataBits - 5) << 4)
+        BitConverter.GetBytes(cflag).CopyTo(termios, 8)
         tcsetattr(fd, TCSANOW, termios)
 
         m_Online = True

@@ -27,4 +27,18 @@ Public Class PuertoSerieTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AbreElPuertoElegidoConSusBitsDeDatos()
+        Using linea As New LineaPty(12), com As New Comunicador
+            ' COM9 chosen first, then COM12 (/dev/ttyS11).
+            com.SerialPort.Puerto = 9
+            com.SerialPort.Puerto = 12
+            com.SerialPort.DataBits = 7
+            Assert.True(com.SerialPort.Open())
+            ' A pty keeps 8 data bits whatever it is asked, so the settings opened with are read.
+            Assert.Equal(7, com.SerialPort.CurrentSettings.dataBits)
+            com.SerialPort.Close()
+        End Using
+    End Sub
+
 End Class
