@@ -152,10 +152,11 @@ Public Class AsciiProtocol
                     LongToHexStr_LH = CStr(-1)
                 End If
             End If
+            If vlLngHex.Length Mod 2 = 1 Then vlLngHex = "0" & vlLngHex
 
             LongToHexStr_LH = ""
             ' Swaps byte order by taking digit pairs from the right end, e.g. "1234" becomes
-            ' "3412". This needs an even digit count, so pass vlBytes.
+            ' "3412". An odd digit count got a leading zero above.
             For vlIdxByte = vlLngHex.Length To 2 Step -2
                 vIdxHexStr = vlIdxByte - 2
                 LongToHexStr_LH = LongToHexStr_LH & vlLngHex.Substring(vIdxHexStr, 2)
@@ -190,6 +191,7 @@ Public Class AsciiProtocol
                     LongToHexStr_LHNegativos = CStr(-1)
                 End If
             End If
+            If vlLngHex.Length Mod 2 = 1 Then vlLngHex = "0" & vlLngHex
 
             LongToHexStr_LHNegativos = ""
             For vlIdxByte = vlLngHex.Length To 2 Step -2
@@ -261,6 +263,8 @@ Public Class AsciiProtocol
                     LongToHexChr(-1)
                 End If
             End If
+            ' An odd digit count gets a leading zero, so every character comes from a whole byte.
+            If vlLngHex.Length Mod 2 = 1 Then vlLngHex = "0" & vlLngHex
 
             vlLngStr = ""
             ' Turns each hex digit pair into one character, so the result has one character per
@@ -327,9 +331,9 @@ Public Class AsciiProtocol
             With pPaquete
                 .Append(InicioPaquete(&H10, Equipo))
                 ' A zero count is replaced by one derived from the data length, at four hex digits
-                ' per register. Math.Round rounds halves to even here.
+                ' per register, a part register counting as one.
                 If nroRegistros = 0 Then
-                    nroRegistros = Math.Round(datosHexaString.Length / 4 + 0.5, 0)
+                    nroRegistros = Math.Ceiling(datosHexaString.Length / 4)
                 End If
                 .AppendFormat("{0}{1}", AsciiProtocol.LongToHexStr(CInt(startAddress), 2), AsciiProtocol.LongToHexStr(CType(nroRegistros, Int32), 2))
 

@@ -4,6 +4,8 @@ Public Class AsciiProtocolTests
     Public Sub ArmaLasTramasConInicioLrcYFin()
         Assert.Equal(":01030000000AF2" & vbCrLf, AsciiProtocol.ArmarPaqueteModbus(3, 1, 0, 10))
         Assert.Equal(":011000010002040001000ADD" & vbCrLf, AsciiProtocol.ArmarPaquetePresetMultipleRegister(1, 1, 2, "0001000A"))
+        ' With no count given, four hex digits make one register.
+        Assert.Equal("0001", AsciiProtocol.ArmarPaquetePresetMultipleRegister(1, 1, 0, "000A").Substring(9, 4))
         Assert.Equal(":010600020064" & AsciiProtocol.CalculateLRC("010600020064") & vbCrLf, AsciiProtocol.ArmarPaquetePresetSingleRegister(1, 2, 100))
         Assert.Equal(":0141", AsciiProtocol.InicioPaquete(&H41, 1))
     End Sub
@@ -39,6 +41,7 @@ Public Class AsciiProtocolTests
         Assert.Equal("41542B435351", AsciiProtocol.StringToHexStr_LH("AT+CSQ", 0))
         Assert.Equal("AB", AsciiProtocol.LongToHexChr(&H4142, 2))
         Assert.Equal(ChrW(0) & "A", AsciiProtocol.LongToHexChr(&H41, 2))
+        Assert.Equal(ChrW(10), AsciiProtocol.LongToHexChr(10))
     End Sub
 
     <Fact>
