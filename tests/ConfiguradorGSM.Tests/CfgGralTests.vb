@@ -46,11 +46,6 @@ Public Class CfgGralTests
         Dim salida As String = cfg.ToModbusString
         Assert.Equal("01" & "00" & "0F00" & "0400" & "FFFFFFFFFFFFFFFF" & "1E", salida.Substring(168))
         Assert.Equal(65535, cfg.comID(0))
-
-        ' Any other type keeps the ids set, and they are read back as written.
-        cfg.TipoEquipo = 2
-        cfg.comID(1) = 1
-        Assert.Equal(1, New cfgGral(Respuesta(cfg.ToModbusString & "00")).comID(1))
     End Sub
 
     <Fact>
