@@ -74,10 +74,6 @@ Public Class PuertoSerie
             Select Case value
                 Case Is < 0
                     Throw New ApplicationException("El puerto especificado es inválido")
-                Case Is >= 10
-                    m_Puerto = value
-                    m_SerialPort = "COM" & m_Puerto.ToString & ":"
-                    OnParameterChange()
                 Case Else
                     m_Puerto = value
                     m_SerialPort = "COM" & m_Puerto.ToString & ":"
