@@ -8,6 +8,17 @@ Public Class VentanaTests
         Return ventana
     End Function
 
+    ''' <summary>
+    ''' Runs the window's events until the condition holds, for at most ten seconds.
+    ''' </summary>
+    Private Shared Sub EsperarHasta(ByVal condicion As Func(Of Boolean))
+        Dim limite As Date = Date.Now.AddSeconds(10)
+        Do Until condicion() OrElse Date.Now > limite
+            Windows.Forms.Application.DoEvents()
+            Thread.Sleep(50)
+        Loop
+    End Sub
+
     <Fact>
     Public Sub LaVentanaAbreConSusListasYSinEdicionHastaLeer()
         Using linea As New LineaPty(9), app As New ConfiguradorGSM.Application
@@ -67,11 +78,7 @@ Public Class VentanaTests
 
             ventana.btnSignalTest.PerformClick()
             Assert.Equal("Finalizar Ciclo", ventana.btnSignalTest.Text)
-            Dim limite As Date = Date.Now.AddSeconds(10)
-            Do Until ventana.lblNumSignal.Text = "7" OrElse Date.Now > limite
-                Windows.Forms.Application.DoEvents()
-                Thread.Sleep(50)
-            Loop
+            EsperarHasta(Function() ventana.lblNumSignal.Text = "7")
             Assert.Equal(7, ventana.pgbarSeñal.Value)
             Assert.Equal("7", ventana.lblNumSignal.Text)
             Assert.Equal("-99", ventana.lblvalDbm.Text)
@@ -101,11 +108,7 @@ Public Class VentanaTests
                                     End Sub
             cierre.Start()
             ventana.btnSignalTest.PerformClick()
-            Dim limite As Date = Date.Now.AddSeconds(10)
-            Do Until (tmrConAviso.HasValue AndAlso ventana.btnSignalTest.Text = "Iniciar Ciclo") OrElse Date.Now > limite
-                Windows.Forms.Application.DoEvents()
-                Thread.Sleep(50)
-            Loop
+            EsperarHasta(Function() tmrConAviso.HasValue AndAlso ventana.btnSignalTest.Text = "Iniciar Ciclo")
             cierre.Dispose()
             Assert.False(tmrConAviso)
             Assert.False(ventana.tmrSenal.Enabled)
