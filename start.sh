@@ -5,9 +5,9 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 
-dotnet build 001_ConfiguradorGSM/src/ConfiguradorGSM.vbproj -nologo -v q
+dotnet build src/ConfiguradorGSM/ConfiguradorGSM.vbproj -nologo -v q
 dotnet build stubs/EquipoGSM/EquipoGSM.vbproj -nologo -v q
-bin=001_ConfiguradorGSM/src/bin/Debug/net48
+bin=src/ConfiguradorGSM/bin/Debug/net48
 
 # Mono shows other processes under the name of its runtime binary. A link to the runtime named
 # after the program lets Sub Main's single-instance check see a second instance.
