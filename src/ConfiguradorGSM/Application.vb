@@ -33,7 +33,7 @@ Public Class Application
         Dim mensajeParaUsuario As New StringBuilder("")
         With mensajeParaUsuario
             .AppendFormat("La aplicación ha generado un error. {0} La información del mismo ha sido almacenada.", Environment.NewLine)
-            .AppendFormat("[{0}]", e.Exception.Message.ToString)
+            .AppendFormat("[{0}]", e.Exception.Message)
         End With
         MessageBox.Show(mensajeParaUsuario.ToString, AppName, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
@@ -53,8 +53,8 @@ Public Class Application
             With mensaje
                 .AppendFormat("Tipo: {0}{1}", excepcion.GetType.ToString, Environment.NewLine)
                 .AppendFormat("Descripcion: {0}{1}", excepcion.Message, Environment.NewLine)
-                If excepcion.StackTrace.ToString.Length > 0 Then
-                    .AppendFormat("StackTrace: {0}{1}", excepcion.StackTrace.ToString, Environment.NewLine)
+                If excepcion.StackTrace.Length > 0 Then
+                    .AppendFormat("StackTrace: {0}{1}", excepcion.StackTrace, Environment.NewLine)
                 Else
                     .AppendFormat("StackTrace: ---- {0}", Environment.NewLine)
                 End If
@@ -254,16 +254,15 @@ Public Class Application
             With _message
                 .AppendFormat("{0}********* Exception Information Record ********* {0}", Environment.NewLine)
                 .AppendFormat("{0}Date Time: {1}{0}", Environment.NewLine, (Date.Now.ToString))
-                .AppendFormat("{0}Main Exception Information: {1}", Environment.NewLine, exception.Message.ToString)
+                .AppendFormat("{0}Main Exception Information: {1}", Environment.NewLine, exception.Message)
                 If exception.StackTrace IsNot Nothing Then
-                    .AppendFormat("{0}StackTrace Information:{0}{1}", Environment.NewLine, exception.StackTrace.ToString)
+                    .AppendFormat("{0}StackTrace Information:{0}{1}", Environment.NewLine, exception.StackTrace)
                 Else
                     .AppendFormat("{0}No additional StackTrace Information.-{0}", Environment.NewLine)
                 End If
-                _inner = Nothing
                 _inner = exception.InnerException
                 While _inner IsNot Nothing
-                    .AppendFormat("{0}Inner Exception Information:{0} {1}", Environment.NewLine, _inner.Message.ToString)
+                    .AppendFormat("{0}Inner Exception Information:{0} {1}", Environment.NewLine, _inner.Message)
                     _inner = _inner.InnerException
                 End While
                 .AppendFormat("{0}************ End Exception Record **************{0}", Environment.NewLine)
@@ -357,24 +356,20 @@ Public Class Application
     Public Overridable Sub SaveInUserConfiguration(ByVal owner As String, ByVal propertyName As String, ByVal value As Double)
         Dim info As UserConfiguration.InformationRow = GetUserConfigurationRow(owner, propertyName, True)
         info.NumericValue = value
-        info = Nothing
     End Sub
     Public Overridable Sub SaveInUserConfiguration(ByVal owner As String, ByVal propertyName As String, ByVal value As Date)
         Dim info As UserConfiguration.InformationRow = GetUserConfigurationRow(owner, propertyName, True)
         info.DateValue = value
-        info = Nothing
     End Sub
 
     Public Overridable Sub SaveInUserConfiguration(ByVal owner As String, ByVal propertyName As String, ByVal value As String)
         Dim info As UserConfiguration.InformationRow = GetUserConfigurationRow(owner, propertyName, True)
         info.StringValue = value
-        info = Nothing
     End Sub
 
     Public Overridable Sub SaveInUserConfiguration(ByVal owner As String, ByVal propertyName As String, ByVal value As Boolean)
         Dim info As UserConfiguration.InformationRow = GetUserConfigurationRow(owner, propertyName, True)
         info.BooleanValue = value
-        info = Nothing
     End Sub
 
     Public Overridable Function GetUserConfigurationDouble(ByVal owner As String, ByVal propertyName As String, Optional ByVal defaultValue As Double = Double.NaN) As Double
@@ -441,14 +436,12 @@ Public Class Application
         Else
             Return defaultValue
         End If
-        info = Nothing
         info = GetUserConfigurationRow(owner, String.Format("{0}_Font{1}", propertyName, "Name"))
         If info IsNot Nothing Then
             familyName = info.StringValue
         Else
             Return defaultValue
         End If
-        info = Nothing
         info = GetUserConfigurationRow(owner, String.Format("{0}_Font{1}", propertyName, "SizeInPoints"))
         If info IsNot Nothing Then
             sizeInPoints = info.NumericValue

@@ -62,8 +62,6 @@ Partial Public Class frmPpal
         Dim Puerto As Integer
         Dim Velocidad As Integer
 
-        Velocidad = -1
-
         If Not cboPuertos.SelectedItem Is Nothing Then
             Puerto = CInt(cboPuertos.SelectedValue)
         End If
@@ -98,10 +96,10 @@ Partial Public Class frmPpal
 #Region "Métodos privados"
 
     Private Sub CargarPuertos()
-        Dim Puerto As String
+        Dim Puerto As Integer
 
-        ' Holds the port number as a string before the combo is bound.
-        Puerto = m_oApp.Comunicador.SerialPort.Puerto.ToString
+        ' Holds the port number before the combo is bound.
+        Puerto = m_oApp.Comunicador.SerialPort.Puerto
         'Puertos
         With cboPuertos
             ' DisplayMember and ValueMember are set before DataSource so the binding uses Nombre
@@ -112,7 +110,7 @@ Partial Public Class frmPpal
         End With
         ' Binding selected the first port. Selecting the port held above raises
         ' SelectedIndexChanged, which runs SetCommSettings and stores the settings again.
-        cboPuertos.SelectedValue = CInt(Puerto)
+        cboPuertos.SelectedValue = Puerto
     End Sub
 
     Private Sub CargarVelocidades()
@@ -150,7 +148,7 @@ Partial Public Class frmPpal
             For i As Integer = 0 To arrModelos.GetUpperBound(0)
                 ' Each item's Indice is its position in the list. TipoEquipo is exchanged as
                 ' SelectedIndex, so the list order must match the device types.
-                Modelos.Add(New ItemLista(i, arrModelos(i).ToString))
+                Modelos.Add(New ItemLista(i, arrModelos(i)))
             Next
             cboEquipos.Items.Clear()
             cboEquipos.DataSource = Modelos
@@ -221,29 +219,29 @@ Partial Public Class frmPpal
                     'Socket1
                     DireccionIP1.DireccionIP() = .g20ComUsrData(0).IpDestino
                     'En fig tabla de protocolo, el SOCKET TIENE UN FORMATO DE 2 BYTES
-                    txtSocket1.Text = CInt(.g20ComUsrData(0).SocketDestino)
+                    txtSocket1.Text = .g20ComUsrData(0).SocketDestino
                     ' Changing Checked raises CheckedChanged, which enables the matching gbSocket
                     ' group.
                     chkHabilitado1.Checked = .g20ComUsrData(0).SocketHabilitado
-                    txtCommId1.Text = CInt(.comID(0))
+                    txtCommId1.Text = .comID(0)
 
                     'Socket2
                     DireccionIP2.DireccionIP = .g20ComUsrData(1).IpDestino
-                    txtSocket2.Text = CInt(.g20ComUsrData(1).SocketDestino)
+                    txtSocket2.Text = .g20ComUsrData(1).SocketDestino
                     chkHabilitado2.Checked = .g20ComUsrData(1).SocketHabilitado
-                    txtCommId2.Text = CInt(.comID(1))
+                    txtCommId2.Text = .comID(1)
 
                     'Socket3
                     DireccionIP3.DireccionIP = .g20ComUsrData(2).IpDestino
-                    txtSocket3.Text = CInt(.g20ComUsrData(2).SocketDestino)
+                    txtSocket3.Text = .g20ComUsrData(2).SocketDestino
                     chkHabilitado3.Checked = .g20ComUsrData(2).SocketHabilitado
-                    txtCommId3.Text = CInt(.comID(2))
+                    txtCommId3.Text = .comID(2)
 
                     'Socket4
                     DireccionIP4.DireccionIP = .g20ComUsrData(3).IpDestino
-                    txtSocket4.Text = CInt(.g20ComUsrData(3).SocketDestino)
+                    txtSocket4.Text = .g20ComUsrData(3).SocketDestino
                     chkHabilitado4.Checked = .g20ComUsrData(3).SocketHabilitado
-                    txtCommId4.Text = CInt(.comID(3))
+                    txtCommId4.Text = .comID(3)
 
                 End With
 
@@ -273,7 +271,7 @@ Partial Public Class frmPpal
             Me.Cursor = Cursors.WaitCursor
             ' Controls are disabled on both success and failure. A new read is needed before
             ' editing again.
-            Dim bFinalizado As Boolean = m_oApp.Comunicador.FinalizarModoConfiguracion()
+            m_oApp.Comunicador.FinalizarModoConfiguracion()
             EstadoControles(False)
         Catch ex As Exception
             'Informar
@@ -330,7 +328,6 @@ Partial Public Class frmPpal
                     .comID(0) = CInt(txtCommId1.Text)
 
                     'Socket2
-                    .g20ComUsrData(1).IpDestino = DireccionIP2.DireccionIP()
                     .g20ComUsrData(1).IpDestino = DireccionIP2.DireccionIP()
                     .g20ComUsrData(1).SocketDestino = CInt(txtSocket2.Text)
                     .g20ComUsrData(1).SocketHabilitado = chkHabilitado2.Checked

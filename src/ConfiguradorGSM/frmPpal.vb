@@ -1,7 +1,7 @@
 Partial Public Class frmPpal
     Inherits System.Windows.Forms.Form
 
-#Region "Declaraciones de contorl"
+#Region "Declaraciones de control"
     ''' <summary>
     ''' WithEvents fields rewire their Handles clauses whenever a new control is assigned, so
     ''' replace these only through the field.

@@ -70,34 +70,26 @@ Module modConfiguradorGSM
         'Devuelve la diferencia de fechas, seteara en el intervalo que obtenga
         Dim _lDiferencia As Double = 0
         Try
-            Dim var_TimeSpano As New System.TimeSpan(FechaInicio.Ticks - FechaFinal.Ticks)
+            Dim oTimeSpan As New System.TimeSpan(FechaInicio.Ticks - FechaFinal.Ticks)
 
-            With var_TimeSpano
+            With oTimeSpan
                 Select Case Intervalo
                     Case IntervalosFechas.Año
-                        'Resultado esperado
-                        _lDiferencia = System.Convert.ToDouble(.TotalDays) / 365
+                        _lDiferencia = .TotalDays / 365
                     Case IntervalosFechas.Dia
-                        'Resultado esperado
-                        _lDiferencia = System.Convert.ToDouble(.TotalDays)
+                        _lDiferencia = .TotalDays
                     Case IntervalosFechas.Hora
-                        'Resultado esperado
-                        _lDiferencia = System.Convert.ToDouble(.TotalHours)
+                        _lDiferencia = .TotalHours
                     Case IntervalosFechas.Mes
-                        'Resultado esperado
-                        _lDiferencia = System.Convert.ToDouble(.TotalDays) / 30
+                        _lDiferencia = .TotalDays / 30
                     Case IntervalosFechas.Milisegundos
-                        'Resultado esperado
-                        _lDiferencia = System.Convert.ToDouble(.TotalMilliseconds)
+                        _lDiferencia = .TotalMilliseconds
                     Case IntervalosFechas.Minutos
-                        'Resultado esperado
-                        _lDiferencia = System.Convert.ToDouble(.TotalMinutes)
+                        _lDiferencia = .TotalMinutes
                     Case IntervalosFechas.Segundos
-                        'Resultado esperado
-                        _lDiferencia = System.Convert.ToDouble(.TotalSeconds)
+                        _lDiferencia = .TotalSeconds
                     Case IntervalosFechas.Ticks
-                        'Resultado esperado
-                        _lDiferencia = System.Convert.ToDouble(.Ticks)
+                        _lDiferencia = .Ticks
                 End Select
             End With
         Catch ex As System.Exception
