@@ -238,14 +238,14 @@ Public Class cfgGral
 
             ' Two-byte fields take four hex characters. Timer at 180, second timer at 184,
             ' receiver IDs 188 to 204, window byte at 204.
-            m_timer0 = CInt(AsciiProtocol.TraerValor(paqueteModbus, insertPos, 2))
+            m_timer0 = AsciiProtocol.TraerValor(paqueteModbus, insertPos, 2)
             insertPos += 4
 
-            m_comTimer = CInt(AsciiProtocol.TraerValor(paqueteModbus, insertPos, 2))
+            m_comTimer = AsciiProtocol.TraerValor(paqueteModbus, insertPos, 2)
             insertPos += 4
 
             For i As Integer = 0 To 3
-                m_comId(i) = CInt(AsciiProtocol.TraerValor(paqueteModbus, insertPos, 2))
+                m_comId(i) = AsciiProtocol.TraerValor(paqueteModbus, insertPos, 2)
                 insertPos += 4
             Next
             m_ventana = CByte(AsciiProtocol.TraerValor(paqueteModbus, insertPos, 1))
@@ -285,7 +285,7 @@ Public Class cfgGral
 
                     ' True is written as 1 and False as 0.
                     .Append(AsciiProtocol.LongToHexStr(Convert.ToInt32(g20ComUsrData(i).SocketHabilitado), 1))
-                    .Append(AsciiProtocol.LongToHexStr_LH(CInt(g20ComUsrData(i).SinUso), 1))
+                    .Append(AsciiProtocol.LongToHexStr_LH(g20ComUsrData(i).SinUso, 1))
                 Next
 
 

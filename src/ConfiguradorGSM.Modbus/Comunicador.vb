@@ -142,7 +142,7 @@ Public Class Comunicador
         End Try
     End Function
 
-    'Iniciar Modo Configuracioan
+    'Iniciar Modo Configuracion
     Public Function InicioModoConfiguracion() As Boolean
         Try
             Dim strVelocidad As String
@@ -175,7 +175,7 @@ Public Class Comunicador
                 ' Turns the member name back into a number, e.g. BR_19200 gives 19200. The port is
                 ' closed first, with close errors ignored, so EnviarPaquete opens it again with
                 ' the new speed and port.
-                .Velocidad = Convert.ToInt32([Enum].GetName(GetType(BaudRates), velocidad).Replace("BR_", "").ToString)
+                .Velocidad = Convert.ToInt32([Enum].GetName(GetType(BaudRates), velocidad).Replace("BR_", ""))
                 .Puerto = numPuerto
             End With
 
@@ -227,7 +227,7 @@ Public Class Comunicador
                 Catch ex As Exception
                 End Try
 
-                .Velocidad = Convert.ToInt32([Enum].GetName(GetType(BaudRates), velocidad).Replace("BR_", "").ToString)
+                .Velocidad = Convert.ToInt32([Enum].GetName(GetType(BaudRates), velocidad).Replace("BR_", ""))
                 .Puerto = numPuerto
             End With
 
@@ -280,7 +280,7 @@ Public Class Comunicador
                 Catch ex As Exception
                 End Try
 
-                .Velocidad = Convert.ToInt32([Enum].GetName(GetType(BaudRates), velocidad).Replace("BR_", "").ToString)
+                .Velocidad = Convert.ToInt32([Enum].GetName(GetType(BaudRates), velocidad).Replace("BR_", ""))
                 .Puerto = numPuerto
             End With
 
@@ -415,7 +415,7 @@ Public Class Comunicador
                             indexRta = m_ModbusResponse.Length
                             rInicio = Date.Now
                         Else
-                            If m_ModbusResponse.EndsWith(Convert.ToChar(13) & Convert.ToChar(10)) Then
+                            If m_ModbusResponse.EndsWith(vbCrLf) Then
                                 Exit Do
                             End If
                         End If
@@ -708,14 +708,14 @@ Module CommonFunctions
             Dim span As TimeSpan = New TimeSpan(FechaInicio.Ticks - FechaFinal.Ticks)
             With span
                 Select Case Intervalo
-                    Case IntervalosFechas.Año : dblResult = CDbl(.TotalDays) / 365
-                    Case IntervalosFechas.Dia : dblResult = CDbl(.TotalDays)
-                    Case IntervalosFechas.Hora : dblResult = CDbl(.TotalHours)
-                    Case IntervalosFechas.Mes : dblResult = CDbl(.TotalDays) / 30
-                    Case IntervalosFechas.Milisegundos : dblResult = CDbl(.TotalMilliseconds)
-                    Case IntervalosFechas.Minutos : dblResult = CDbl(.TotalMinutes)
-                    Case IntervalosFechas.Segundos : dblResult = CDbl(.TotalSeconds)
-                    Case IntervalosFechas.Ticks : dblResult = CDbl(.Ticks)
+                    Case IntervalosFechas.Año : dblResult = .TotalDays / 365
+                    Case IntervalosFechas.Dia : dblResult = .TotalDays
+                    Case IntervalosFechas.Hora : dblResult = .TotalHours
+                    Case IntervalosFechas.Mes : dblResult = .TotalDays / 30
+                    Case IntervalosFechas.Milisegundos : dblResult = .TotalMilliseconds
+                    Case IntervalosFechas.Minutos : dblResult = .TotalMinutes
+                    Case IntervalosFechas.Segundos : dblResult = .TotalSeconds
+                    Case IntervalosFechas.Ticks : dblResult = .Ticks
                 End Select
             End With
         Catch ex As Exception

@@ -33,7 +33,7 @@ Public Class PuertoSerie
 
         Dim valor As String = System.Text.Encoding.ASCII.GetString(destino)
 
-        RaiseEvent ReadChar(valor.ToString)
+        RaiseEvent ReadChar(valor)
 
     End Sub
 
@@ -182,7 +182,7 @@ Public Class PuertoSerie
         End Get
     End Property
 
-    Private _RxTerminator As String = Convert.ToChar(13).ToString & Convert.ToChar(10).ToString
+    Private _RxTerminator As String = vbCrLf
     Private _cantBytesRxTerm As Integer = 2
     Private _carInicio As String = ":"
     Private m_Respuesta As String = ""
