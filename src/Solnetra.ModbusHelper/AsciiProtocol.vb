@@ -135,13 +135,11 @@ Public Class AsciiProtocol
             Dim vlDif As Integer
             Dim vlLngHex As String
             Dim vlCntBytes As Integer
-            Dim vllLongHex As Integer
             Dim vlIdxByte As Integer
             Dim vIdxHexStr As Integer
 
-            vllLongHex = Convert.ToInt32(vlLong)
             vlCntBytes = 2 * vlBytes
-            vlLngHex = vllLongHex.ToString("X")
+            vlLngHex = vlLong.ToString("X")
             If vlCntBytes > 0 Then    'Si vlBytes = 0, Devuelve solo los bytes necesarios
                 vlDif = vlCntBytes - vlLngHex.Length     'Diferencia a completar con ceros.
                 If vlDif > 0 Then
@@ -204,7 +202,7 @@ Public Class AsciiProtocol
         End Try
     End Function
 
-    Public Shared Function StringToHexStr_LH(vlLong As String, Optional vlBytes As Integer = 0) As String
+    Public Shared Function StringToHexStr_LH(vlCadena As String, Optional vlBytes As Integer = 0) As String
         Try
             Dim vlDif As Integer
             Dim vlLngHex As String
@@ -215,8 +213,8 @@ Public Class AsciiProtocol
 
             vlCntBytes = 2 * vlBytes
             vlLngHex = ""       'iniciamos la cadena Hex.
-            For vlIdxChar = 0 To vlLong.Length - 1
-                vlAsciiChar = Convert.ToChar(vlLong.Substring(CInt(vlIdxChar), 1))
+            For vlIdxChar = 0 To vlCadena.Length - 1
+                vlAsciiChar = Convert.ToChar(vlCadena.Substring(CInt(vlIdxChar), 1))
                 vlAsciiVal = Convert.ToInt32(vlAsciiChar)
                 ' Each character code is written in hex without padding. Codes below 0x10 give a
                 ' single digit.
@@ -247,7 +245,6 @@ Public Class AsciiProtocol
             Dim vlLngStr As String
             Dim vlCntBytes As Integer
             Dim vlIdxByte As Integer
-            Dim vlIdxHexStr As Integer
             Dim vlAsciiChar As Char
             Dim vlAsciiValue As Integer
 
@@ -271,8 +268,7 @@ Public Class AsciiProtocol
             ' byte.
             For vlIdxByte = 0 To vlLngHex.Length - 1 Step 2
                 'traer cada 2 posiciones => 2 bytes en asci= 1 byte en hexa.
-                vlIdxHexStr = vlIdxByte
-                vlAsciiValue = Convert.ToInt32(vlLngHex.Substring(vlIdxHexStr, 2), 16)
+                vlAsciiValue = Convert.ToInt32(vlLngHex.Substring(vlIdxByte, 2), 16)
                 vlAsciiChar = Convert.ToChar(vlAsciiValue)
                 vlLngStr = vlLngStr & vlAsciiChar.ToString
             Next
@@ -372,15 +368,13 @@ Public Class AsciiProtocol
 
     Public Shared Function InicioPaquete(func As Integer, equipo As Integer) As String
         Dim strPaq As New StringBuilder("")
-        Dim iniPaquete As String
         'Armo el comienzo del paquete que se repite
         With strPaq
             ' The slave and function must be 0..255 so that each prints as exactly two digits
             ' after the colon.
             .AppendFormat(":{0}{1}", AsciiProtocol.LongToHexStr(equipo, 1), AsciiProtocol.LongToHexStr(func, 1))
         End With
-        iniPaquete = strPaq.ToString
-        Return iniPaquete
+        Return strPaq.ToString
     End Function
     Public Shared Function FinalPaquete(paquete As String) As String
         Dim strPaq As New StringBuilder("")
@@ -389,7 +383,7 @@ Public Class AsciiProtocol
             ' The LRC skips the leading ':', so paquete must start with it. CR LF follows the
             ' checksum.
             .AppendFormat("{0}{1}", paquete, AsciiProtocol.CalculateLRC(paquete.Substring(1, paquete.Length - 1)))
-            .Append(Convert.ToChar(13).ToString() & Convert.ToChar(10).ToString())
+            .Append(vbCrLf)
         End With
         Return strPaq.ToString
     End Function
@@ -398,7 +392,7 @@ Public Class AsciiProtocol
         Try
             ' :010304000100074CCC + CR LF
             If Paquete.StartsWith(":") Then
-                If Paquete.EndsWith(Convert.ToChar(13) & Convert.ToChar(10)) Then
+                If Paquete.EndsWith(vbCrLf) Then
                     ' The last four characters are the two LRC digits and CR LF.
                     Dim PaqueteModbus As String = Paquete.Substring(0, Paquete.Length - 4)
                     Dim CalculoLRC As String = AsciiProtocol.CalculateLRC(PaqueteModbus.Substring(1, PaqueteModbus.Length - 1))
@@ -427,8 +421,7 @@ Public Class AsciiProtocol
 
     Public Shared Function ResponseIsEcho(query As String, slaveResponse As String) As Boolean
         ' Requires an exact, case-sensitive match of the whole frame, including LRC and CR LF.
-        Dim result As Boolean = True And (query = slaveResponse)
-        Return result
+        Return query = slaveResponse
     End Function
 
 End Class
