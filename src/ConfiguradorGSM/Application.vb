@@ -281,7 +281,6 @@ Public Class Application
                 MyStreamWriter = New IO.StreamWriter(fs)
                 MyStreamWriter.Write(MensajeFichero)
                 MyStreamWriter.Close()
-                fs.Close()
             Catch ex As Exception
             Finally
                 If fs IsNot Nothing Then fs.Close()
@@ -307,7 +306,6 @@ Public Class Application
             ' One line per entry: the current date and time, a space, then the message.
             MyStreamWriter.Write(String.Format("{0} {1}{2}", Date.Now.ToString, mensaje, Environment.NewLine))
             MyStreamWriter.Close()
-            fs.Close()
         Catch ex As Exception
         Finally
             If fs IsNot Nothing Then fs.Close()

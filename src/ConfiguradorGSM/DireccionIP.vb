@@ -51,9 +51,6 @@ Public Class DireccionIP
 
             ' Requires exactly four bytes; a shorter or longer array raises an exception.
             If direccionIP.Length = 4 Then
-                For i As Integer = 0 To 3
-                    _dirIP(i) = direccionIP(i)
-                Next
                 Me.direccionIP = String.Join(".", direccionIP)
             Else
                 Throw New Exception("Array de bytes no debe ser mayor a 4 elementos")
